@@ -5,6 +5,7 @@ Public Class expansionrules
     ''' pressed, so Cancel leaves the committed rules untouched.
     ''' </summary>
     Dim tmrulecoll As New ArrayList
+    Private expsave As Boolean
 
 
     Private Sub cancelbutclick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cancelbut.Click
@@ -12,7 +13,7 @@ Public Class expansionrules
         ' this path.
         tmrulecoll.Clear()
         Me.Close()
-        minimin.minihooker.erulez.ContextMenu = minimin.minihooker.erulez.erulezmenu()
+        MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If expsave Then
             saveexminolist()
         End If
@@ -25,20 +26,20 @@ Public Class expansionrules
         tmpminorrules.Clear()
         tmpminorrules.AddRange(tmrulecoll)
         Me.Close()
-        minimin.minihooker.erulez.ContextMenu = minimin.minihooker.erulez.erulezmenu
+        MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If expsave Then
             saveexminolist()
         End If
     End Sub
 
     Private Sub loadrules(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        expsave = expsavedialogue()
+        expsave = autosave
         If expsave Then
             readexminoconfig()
         End If
 
         ' The context menu is removed while the dialog is open, and both OK and Cancel rebuild it.
-        minimin.minihooker.erulez.ContextMenu = Nothing
+        MainForm.TrayIcon.ContextMenu = Nothing
         Shortcutlistbox.Items.Clear()
         Correctionlistbox.Items.Clear()
 
@@ -197,9 +198,9 @@ Public Class expansionrules
     End Sub
 
     Private Sub scaddbutclick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scaddbutton.Click
-        ' When trial is False and exactly five shortcuts are listed, the rule is refused and
+        ' When RegStatus is False and exactly five shortcuts are listed, the rule is refused and
         ' nothing is added.
-        If Not trial And Shortcutlistbox.Items.Count = 5 Then
+        If Not RegStatus And Shortcutlistbox.Items.Count = 5 Then
             MsgBox("Only rules up to the first five alphanumerically will be enabled for the unregistered version of TypeMate. The fully functional version can be unlocked by going to www.vendor.example", MsgBoxStyle.Exclamation, Nothing)
         Else
             Dim thetemprule As New tmprule

@@ -22,17 +22,17 @@ Public Class MainForm
             RegStatus = False
             TrialInfo.CheckTrial()
             If Not TrialInfo.IsExpired Then
-                ' Only an unexpired trial gets the Start Trial button in place of No Thanks.
-                RegisterForm.cmdNoThanks.Visible = False
-                RegisterForm.cmdStartTrial.Visible = True
+                ' Only an unexpired trial gets Register Later in place of Exit TypeMate.
+                TrialReminderForm.appexit.Visible = False
+                TrialReminderForm.RegLaterButton.Visible = True
             End If
-            RegisterForm.ShowDialog()
+            TrialReminderForm.ShowDialog()
             TrialTimer.Enabled = True
         End If
 
 
         TrayIcon.Visible = True
-        TrayIcon.Icon = ImageResources.GetIcon()
+        TrayIcon.Icon = My.Resources.TypeMateIcon
         TrayIcon.Text = My.Application.Info.ProductName
 
         If Not RegStatus Then
@@ -46,15 +46,15 @@ Public Class MainForm
         ' The flags tested below are read after ReadSettings, so the values it loads apply.
         ReadSettings()
 
-        If AddXAuto Then
-            CreateStartupLink(StartupLinkName, LinkArg)
+        If autoloadac Then
+            loadlanguage()
         End If
 
-        If AddTAuto Then
-            AddTorrentClientLink(TorrentLinkName, TorrentArg)
+        If autosave Then
+            readexminoconfig()
         End If
 
-        If HMSet Then
+        If autolaunchex Then
             AppData.MirrorHotkeys()
         End If
 
@@ -76,7 +76,7 @@ Public Class MainForm
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles SettingsItem.Click
-        HotkeyForm.ShowDialog()
+        expansions.ShowDialog()
     End Sub
 
     Private Sub MenuOpen_Click(ByVal sender As System.Object, _
@@ -87,7 +87,7 @@ Public Class MainForm
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles HelpItem.Click
-        AboutForm.ShowDialog()
+        about.ShowDialog()
     End Sub
 
     Private Sub MenuExit_Click(ByVal sender As System.Object, _
@@ -97,7 +97,9 @@ Public Class MainForm
         ' Release the mirrored hotkeys before the application exits.
         UnMirrorHotkeys()
         TrayIcon.Visible = False
-        Application.Exit()
+        ' Closing the main form ends the program; under Mono, Application.Exit left the message
+        ' loop running.
+        Me.Close()
 
     End Sub
 
@@ -117,14 +119,14 @@ Public Class MainForm
     End Sub
 
     Private Sub MenuItem7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
-        SettingsForm.ShowDialog()
+        expansionrules.ShowDialog()
     End Sub
 
     Private Sub MenuItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RegisterItem.Click
         If Not RegStatus Then
             ' Opening support stops the recurring trial prompt.
             TrialTimer.Enabled = False
-            SupportForm.ShowDialog()
+            register.ShowDialog()
         Else
             MsgBox("This is a registered feature only, please purchase a number to gain access to registered features", MsgBoxStyle.Information)
 
@@ -133,8 +135,8 @@ Public Class MainForm
 
 
     Private Sub clipboardrestore_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearTimer.Tick
-        ' One-shot timer. It turns itself off, so the restore runs once, 1000 ms after the timer
-        ' is started.
+        ' One-shot timer. It turns itself off, so the restore runs once, the Options delay after the
+        ' timer is started.
         ClearTimer.Enabled = False
         RestoreClipboard(ClipboardBackup)
     End Sub
@@ -157,11 +159,11 @@ Public Class MainForm
         If Not TrialInfo.IsExpired Then
 
             If Not TrialInfo.IsExpired Then
-                RegisterForm.cmdNoThanks.Visible = False
-                RegisterForm.cmdStartTrial.Visible = True
+                TrialReminderForm.appexit.Visible = False
+                TrialReminderForm.RegLaterButton.Visible = True
             End If
             TrialTimer.Enabled = False
-            RegisterForm.ShowDialog()
+            TrialReminderForm.ShowDialog()
         End If
 
     End Sub
@@ -175,7 +177,7 @@ Public Class MainForm
             Dim testaddress As String = "http://www.typemate.example/typemate/ping.php"
 
             client = New System.Net.WebClient
-            client.Headers.Add("User-Agent", "TypeMate" & My.Application.Info.Title & Left(My.Application.Info.Version.ToString(), 5) & ") IE 7.0 (Windows NT 6.0)")
+            client.Headers.Add("User-Agent", "TypeMate" & My.Application.Info.Title & Microsoft.VisualBasic.Left(My.Application.Info.Version.ToString(), 5) & ") IE 7.0 (Windows NT 6.0)")
             stream = client.OpenRead(testaddress)
             reader = New System.IO.StreamReader(stream)
             htmlstring = reader.ReadToEnd

@@ -131,7 +131,7 @@ Partial Class Options
         Me.enablecheck.Name = "enablecheck"
         Me.enablecheck.Size = New System.Drawing.Size(160, 17)
         Me.enablecheck.TabIndex = 2
-        Me.enablecheck.Text = "Autocorrect Capitalization"
+        Me.enablecheck.Text = "Enable Autoexpansion"
         Me.enablecheck.UseVisualStyleBackColor = True
         '
         'autolaunchcheck
@@ -141,7 +141,7 @@ Partial Class Options
         Me.autolaunchcheck.Name = "autolaunchcheck"
         Me.autolaunchcheck.Size = New System.Drawing.Size(217, 17)
         Me.autolaunchcheck.TabIndex = 1
-        Me.autolaunchcheck.Text = "Pause Processing While Editing Rules"
+        Me.autolaunchcheck.Text = "Autolaunch when TypeMate starts in Extended Mode"
         Me.autolaunchcheck.UseVisualStyleBackColor = True
         '
         'ExpansionTab
@@ -192,7 +192,7 @@ Partial Class Options
         Me.autocorrectcheck.Name = "autocorrectcheck"
         Me.autocorrectcheck.Size = New System.Drawing.Size(267, 17)
         Me.autocorrectcheck.TabIndex = 4
-        Me.autocorrectcheck.Text = "Autolaunch when TypeMate starts in Extended Mode"
+        Me.autocorrectcheck.Text = "Autocorrect Capitalization"
         Me.autocorrectcheck.UseVisualStyleBackColor = True
         '
         'pausecheck
@@ -202,7 +202,7 @@ Partial Class Options
         Me.pausecheck.Name = "pausecheck"
         Me.pausecheck.Size = New System.Drawing.Size(249, 17)
         Me.pausecheck.TabIndex = 3
-        Me.pausecheck.Text = "Enable Autoexpansion"
+        Me.pausecheck.Text = "Pause Processing While Editing Rules"
         Me.pausecheck.UseVisualStyleBackColor = True
         '
         'AutocompleteTab

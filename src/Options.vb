@@ -4,15 +4,16 @@
 ''' by these handlers, not by its name or caption.
 ''' </summary>
 Public Class Options
+    Private appactive As Boolean
     Private Sub Options_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Remember whether hooks were running, so the dialog only resumes hooks that it paused
         ' itself.
-        appactive = rulesporadic()
+        appactive = AreHotkeysMirrored()
         If appactive Then
-            pauseenhbk()
+            UnMirrorHotkeys()
         End If
         ' The tray menu is detached while the dialog is open and reattached on OK or Cancel.
-        cNotifyIcon.nIcon.ContextMenu = Nothing
+        MainForm.TrayIcon.ContextMenu = Nothing
         ' This must run before autocomplete is read below, because checking pausecheck fires its
         ' handler, which can clear autocomplete first.
         If timerpause Then
@@ -73,9 +74,9 @@ Public Class Options
     ''' </summary>
     Private Sub Cancelbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancelbut.Click
         Me.Close()
-        cNotifyIcon.nIcon.ContextMenu = cNotifyIcon.myIconCM
+        MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If appactive Then
-            resumeenhbk()
+            MirrorHotkeys()
         End If
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -84,15 +85,15 @@ Public Class Options
         End If
     End Sub
     Private Sub OKbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKbut.Click
-        ' This runs caststringinit or bindingsinit on every OK, whether or not the box changed.
+        ' This mirrors or unmirrors on every OK, whether or not the box changed.
         If autolaunchcheck.Checked = True Then
             autolaunchex = True
             writesetting("AutoLaunchEX", "1")
-            caststringinit()
+            MirrorHotkeys()
         Else
             autolaunchex = False
             writesetting("AutoLaunchEX", "0")
-            bindingsinit()
+            UnMirrorHotkeys()
         End If
         If autoloadrulescheck.Checked = True Then
             autosave = True
@@ -158,9 +159,9 @@ Public Class Options
         clipboarddelay = CStr(restoredelaynumeric.Value * 1000)
         rulefile = Autoloadfilenametext.Text
         acfile = autocompletefilenametext.Text
-        cNotifyIcon.nIcon.ContextMenu = cNotifyIcon.myIconCM
+        MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If appactive Then
-            resumeenhbk()
+            MirrorHotkeys()
         End If
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

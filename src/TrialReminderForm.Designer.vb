@@ -42,6 +42,7 @@ Partial Class TrialReminderForm
         Me.RegLaterButton.Size = New System.Drawing.Size(100, 23)
         Me.RegLaterButton.TabIndex = 0
         Me.RegLaterButton.Text = "Register Later"
+        Me.RegLaterButton.Visible = False
         '
         'InfoGroupBox
         '
@@ -109,7 +110,6 @@ Partial Class TrialReminderForm
         Me.appexit.Size = New System.Drawing.Size(100, 23)
         Me.appexit.TabIndex = 4
         Me.appexit.Text = "Exit TypeMate"
-        Me.appexit.Visible = False
         '
         'TrialReminderForm
         '

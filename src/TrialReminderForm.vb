@@ -9,7 +9,7 @@ Public Class TrialReminderForm
 
     Private Sub regkey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnterKeyButton.Click
         Me.Close()
-        Form1.rcm.Enabled = False
+        MainForm.RegisterItem.Enabled = False
         register.ShowDialog()
     End Sub
 
@@ -24,10 +24,10 @@ Public Class TrialReminderForm
 
     Private Sub appexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles appexit.Click
         'remove system tray icon
-        delst()
+        UnMirrorHotkeys()
         ' Hide the tray icon first, because End stops the process at once, skipping normal form
         ' shutdown.
-        Form1.clsicon.Visible = False
+        MainForm.TrayIcon.Visible = False
 
         End
     End Sub

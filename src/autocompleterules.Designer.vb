@@ -93,7 +93,7 @@ Partial Class autocompleterules
         'AddButton
         '
         Me.AddButton.Enabled = False
-        Me.AddButton.Image = Global.TypeMate.Resources2.acadd
+        Me.AddButton.Image = Global.TypeMate.My.Resources.Resources.acadd
         Me.AddButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.AddButton.Location = New System.Drawing.Point(12, 289)
         Me.AddButton.Name = "acaddbutton"
@@ -106,7 +106,7 @@ Partial Class autocompleterules
         'DeleteButton
         '
         Me.DeleteButton.Enabled = False
-        Me.DeleteButton.Image = Global.TypeMate.Resources2.acremove
+        Me.DeleteButton.Image = Global.TypeMate.My.Resources.Resources.acremove
         Me.DeleteButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.DeleteButton.Location = New System.Drawing.Point(109, 289)
         Me.DeleteButton.Name = "acdeletebutton"

@@ -6,16 +6,17 @@ Public Class autocompleterules
     ''' it back, so Cancel discards the changes.
     ''' </summary>
     Dim thendictionary As New ArrayList
+    Private reloadlanguagesettings As Boolean
     Sub New()
         InitializeComponent()
     End Sub
     Private Sub autocompleterules_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        reloadlanguagesettings = getreloadsetting()
+        reloadlanguagesettings = autoloadac
         If reloadlanguagesettings Then loadlanguage()
         ' The context menu stays removed while the dialog is open. Both OK and Cancel put
         ' typoramenu back.
-        typeform.typourbox.ContextMenu = Nothing
+        MainForm.TrayIcon.ContextMenu = Nothing
 
         EntryListBox.Items.Clear()
         thendictionary.Clear()
@@ -29,7 +30,7 @@ Public Class autocompleterules
     Private Sub cancelbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         thendictionary.Clear()
         Me.Close()
-        typeform.typourbox.ContextMenu = typeform.typoramenu
+        MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If reloadlanguagesettings Then reloadlanguage()
 
 
@@ -41,7 +42,7 @@ Public Class autocompleterules
         autocompletedictionary.Clear()
         autocompletedictionary.AddRange(thendictionary)
         Me.Close()
-        typeform.typourbox.ContextMenu = typeform.typoramenu
+        MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If reloadlanguagesettings Then reloadlanguage()
     End Sub
     Private Sub clearbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearButton.Click

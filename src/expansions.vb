@@ -1,5 +1,6 @@
 Public Class expansions
     Private shortcutlist As New ArrayList
+    Private conn As Boolean
 
     Sub New()
         InitializeComponent()
@@ -14,15 +15,15 @@ Public Class expansions
             Exit Sub
         End If
         Dim shorttitle As String = AddExpansionTitle.Tag.Text
-        Abbreviation.ExpansionTextBox.Text = String.Empty
+        richtext.EditorBox.Text = String.Empty
         Dim dialresult As DialogResult
-        dialresult = Abbreviation.ShowDialog
+        dialresult = richtext.ShowDialog
         If dialresult = Windows.Forms.DialogResult.OK Then
             ' The RTF keeps the formatting for the expansion; the plain text is the node label and
             ' the match key for edits and deletes.
-            Dim tagstuff As String = Abbreviation.ExpansionTextBox.Rtf
+            Dim tagstuff As String = richtext.EditorBox.Rtf
             Dim shortcutstuff As String
-            shortcutstuff = Abbreviation.ExpansionTextBox.Text
+            shortcutstuff = richtext.EditorBox.Text
             TreeView1.Nodes.Add(shorttitle, shorttitle)
             Dim editor As Integer = TreeView1.Nodes.IndexOfKey(shorttitle)
             TreeView1.Nodes(editor).Nodes.Add(shortcutstuff)
@@ -47,11 +48,11 @@ Public Class expansions
         If TreeView1.SelectedNode.Level <> 0 Then
             Exit Sub
         End If
-        Abbreviation.ExpansionTextBox.Text = String.Empty
-        Dim res As DialogResult = Abbreviation.ShowDialog
+        richtext.EditorBox.Text = String.Empty
+        Dim res As DialogResult = richtext.ShowDialog
         If res = Windows.Forms.DialogResult.OK Then
-            Dim tag As String = Abbreviation.ExpansionTextBox.Rtf
-            Dim shortcutstuff As String = Abbreviation.ExpansionTextBox.Text
+            Dim tag As String = richtext.EditorBox.Rtf
+            Dim shortcutstuff As String = richtext.EditorBox.Text
             TreeView1.SelectedNode.Nodes.Add(shortcutstuff)
             TreeView1.ExpandAll()
             Dim info As New shortcut
@@ -99,7 +100,7 @@ Public Class expansions
         ' Discard the working copy; duplicate still holds the last accepted list.
         shortcutlist.Clear()
         Me.Close()
-        Form1.TreeView2.ContextMenu = Form1.Shortcut
+        MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If conn Then
             closeconnection()
         End If
@@ -112,7 +113,7 @@ Public Class expansions
         ' The main tree's context menu is off while this dialog is open. ControlBox is False, so
         ' OK and Cancel (also Escape) are the only exits, and both restore it and close the
         ' connection.
-        Form1.TreeView2.ContextMenu = Nothing
+        MainForm.TrayIcon.ContextMenu = Nothing
         TreeView1.Nodes.Clear()
         shortcutlist.Clear()
         ' The dialog works on a copy of duplicate; only OK writes it back, so Cancel leaves the
@@ -179,7 +180,7 @@ Public Class expansions
         duplicate.Clear()
         duplicate.AddRange(shortcutlist)
         Me.Close()
-        Form1.TreeView2.ContextMenu = Form1.Shortcut
+        MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If conn Then
             closeconnection()
         End If
@@ -222,11 +223,11 @@ Public Class expansions
                     Exit For
                 End If
             Next
-            Abbreviation.ExpansionTextBox.Rtf = shortcuttag
-            Abbreviation.ShowDialog()
-            If Abbreviation.DialogResult = Windows.Forms.DialogResult.OK Then
-                Dim tag As String = Abbreviation.ExpansionTextBox.Rtf
-                Dim shortcutstuff As String = Abbreviation.ExpansionTextBox.Text
+            richtext.EditorBox.Rtf = shortcuttag
+            richtext.ShowDialog()
+            If richtext.DialogResult = Windows.Forms.DialogResult.OK Then
+                Dim tag As String = richtext.EditorBox.Rtf
+                Dim shortcutstuff As String = richtext.EditorBox.Text
                 Dim shortcutlistcopy As New ArrayList
                 shortcutlistcopy.AddRange(shortcutlist)
                 Dim item As shortcut

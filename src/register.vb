@@ -1,11 +1,12 @@
 Public Class register
+    Private registervar As Boolean
 
     Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         Me.Close()
-        Form1.RefreshToolStripMenuItem.Enabled = True
-        Form1.NotifyIcon1.ContextMenu = Form1.a
+        MainForm.RegisterItem.Enabled = True
+        MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If registervar Then
-            hotkeyenterkey()
+            MirrorHotkeys()
         End If
     End Sub
 
@@ -13,31 +14,31 @@ Public Class register
         ' Each box holds up to 4 characters, so the joined key is at most 19 characters. Empty
         ' boxes give "---".
         Dim pktomb As String = Pk1Box.Text + "-" + Pk2Box.Text + "-" + Pk3Box.Text + "-" + Pk4Box.Text
-        If password(UsernameBox.Text, pktomb) = True Then
+        If LicenseValidator.CheckAppLicensed(UsernameBox.Text, pktomb) = True Then
             setPassword(UsernameBox.Text, pktomb)
             ' The cached values are read back from storage, not taken from the text boxes.
-            __regname = getUsername()
-            __regkey = getPassword()
-            __isreg = True
-            Form1.RefreshToolStripMenuItem.Enabled = False
-            Form1.NotifyIcon1.Text = My.Application.Info.ProductName
+            AppUser = LicenseValidator.GetAppUser()
+            AppUID = LicenseValidator.GetAppUID()
+            RegStatus = True
+            MainForm.RegisterItem.Enabled = False
+            MainForm.TrayIcon.Text = My.Application.Info.ProductName
         Else
-            Form1.RefreshToolStripMenuItem.Enabled = True
+            MainForm.RegisterItem.Enabled = True
         End If
 
         Me.Close()
-        Form1.NotifyIcon1.ContextMenu = Form1.a
+        MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If registervar Then
-            hotkeyenterkey()
+            MirrorHotkeys()
         End If
     End Sub
 
     Private Sub register_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Hotkeys are turned off only when registered. The same flag decides whether they are
+        ' Hotkeys are turned off only when mirrored. The same flag decides whether they are
         ' restored on close, so it must not change in between.
-        registervar = registeredyes()
+        registervar = AreHotkeysMirrored()
         If registervar Then
-            deactivatehotkey()
+            UnMirrorHotkeys()
         End If
         ' Clearing each box raises TextChanged, which runs validation again.
         UsernameBox.Text = String.Empty
@@ -46,16 +47,16 @@ Public Class register
         Pk3Box.Text = String.Empty
         Pk4Box.Text = String.Empty
 
-        ' The tray menu is detached while this dialog is open. Cancel and OK both put Form1.a
+        ' The tray menu is detached while this dialog is open. Cancel and OK both put MainForm.TrayMenu
         ' back, so any new way of closing must do the same.
-        Form1.NotifyIcon1.ContextMenu = Nothing
+        MainForm.TrayIcon.ContextMenu = Nothing
 
     End Sub
 
 
     Sub validatekey()
         Dim pktomb As String = Pk1Box.Text + "-" + Pk2Box.Text + "-" + Pk3Box.Text + "-" + Pk4Box.Text
-        If password(UsernameBox.Text, pktomb) = True Then
+        If LicenseValidator.CheckAppLicensed(UsernameBox.Text, pktomb) = True Then
             OkButton.Enabled = True
         Else
             OkButton.Enabled = False
