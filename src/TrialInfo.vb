@@ -14,7 +14,7 @@ Public Module TrialInfo
             SaveSetting("TypeMate", "Trial", "FirstRun", firstrun)
         End If
         Dim started As Date = Date.ParseExact(firstrun, "yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture)
-        _InstalledDays = TrialDays - CInt((Date.Today - started).TotalDays)
+        _InstalledDays = Math.Max(0, TrialDays - CInt((Date.Today - started).TotalDays))
         IsExpired = _InstalledDays <= 0
     End Sub
 End Module

@@ -59,6 +59,9 @@ Public Class StartTests
         Assert.Equal(0, TrialInfo._InstalledDays)
         Assert.True(TrialInfo.IsExpired)
         Assert.Equal(DaysAgo(14), GetSetting("TypeMate", "Trial", "FirstRun"))
+        SetFirstRun(DaysAgo(30))
+        TrialInfo.CheckTrial()
+        Assert.Equal(0, TrialInfo._InstalledDays)
     End Sub
 
     <Fact>
