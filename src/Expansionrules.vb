@@ -122,7 +122,8 @@ Public Class expansionrules
             ' selection are dropped.
             If Correctionlistbox.Items.Count > 0 Then Correctionlistbox.Items.Clear()
             scaddbutton.Enabled = True
-
+        Else
+            scaddbutton.Enabled = False
         End If
 
         If Correctionlistbox.Text <> String.Empty Then

@@ -159,6 +159,7 @@ Public Class Options
         clipboarddelay = CStr(restoredelaynumeric.Value * 1000)
         rulefile = Autoloadfilenametext.Text
         acfile = autocompletefilenametext.Text
+        wordSeparators = wordsep.Text
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If appactive Then
             MirrorHotkeys()

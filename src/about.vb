@@ -34,7 +34,7 @@ Public NotInheritable Class about
         ' Initialize all of the text displayed on the about form.
         Me.LabelProductName.Text = My.Application.Info.ProductName
         Me.LabelVersion.Text = String.Format(My.Resources.about_Load_Version, _
-                                             Microsoft.VisualBasic.Left(My.Application.Info.Version.ToString, 5))
+                                             My.Application.Info.Version.ToString(3))
         Me.LabelCopyright.Text = My.Application.Info.Copyright
 
         If AppData.sqlite Then

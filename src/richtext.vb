@@ -23,6 +23,7 @@ Public Class richtext
         For Each font In fontFamilies
             Me.FontList.Items.Add(font.Name)
         Next
+        installedFonts.Dispose()
 
         ' Setting these selections raises the SelectedIndexChanged handlers, which call selectfont
         ' with the same font again.
@@ -60,8 +61,13 @@ Public Class richtext
             fs = fs Or FontStyle.Underline
         End If
 
-        ' Point units keep the size equal to the number shown in the size list.
-        Me.currentfont = New Font(fontname, fontsize, fs, GraphicsUnit.Point)
+        ' Point units keep the size equal to the number shown in the size list. A family that lacks
+        ' the chosen style leaves the font as it was.
+        Try
+            Me.currentfont = New Font(fontname, fontsize, fs, GraphicsUnit.Point)
+        Catch ex As ArgumentException
+            Exit Sub
+        End Try
 
         Me.EditorBox.SelectionFont = currentfont
     End Sub
@@ -74,21 +80,23 @@ Public Class richtext
     Public Sub updategui()
         ' Any failure is swallowed, so controls set before it keep their new values and the rest
         ' keep their old ones. A selection that mixes fonts gives a Nothing SelectionFont and ends
-        ' here.
+        ' here. The font and the style boxes are set first, because setting the lists restyles the
+        ' selection through their handlers with the current font and whatever the boxes hold.
         Try
 
             If Me.EditorBox.SelectionFont Is Nothing Then
                 Me.EditorBox.SelectionLength = Me.EditorBox.SelectionLength
             End If
+            Me.BoldCheck.Checked = Me.EditorBox.SelectionFont.Bold
+            Me.ItalicCheck.Checked = Me.EditorBox.SelectionFont.Italic
+            Me.UnderlineCheck.Checked = Me.EditorBox.SelectionFont.Underline
+            Me.currentfont = Me.EditorBox.SelectionFont
             Me.FontList.SelectedItem = Me.EditorBox.SelectionFont.Name
             ' The size list holds whole numbers as strings, so the size is rounded first, e.g.
             ' 9.75 becomes "10".
             Me.SizeList.SelectedItem = CInt(Me.EditorBox.SelectionFont.Size).ToString
             Me.currentcolor = EditorBox.SelectionColor
             Me.ColorButton.BackColor = EditorBox.SelectionColor
-            Me.BoldCheck.Checked = Me.EditorBox.SelectionFont.Bold
-            Me.ItalicCheck.Checked = Me.EditorBox.SelectionFont.Italic
-            Me.UnderlineCheck.Checked = Me.EditorBox.SelectionFont.Underline
         Catch ex As Exception
         End Try
 
@@ -131,6 +139,7 @@ Public Class richtext
 
         ' Restore the old DataObject 
         Clipboard.SetDataObject(old)
+        image.Dispose()
 
     End Sub
 

@@ -31,6 +31,14 @@ Public Class RulesTests
         dialog.Correctionlistbox.SelectedItem = "tea"
         dialog.crdeletebutton.PerformClick()
         AddShortcut(dialog, "adn", "and")
+        dialog.Shortcutlistbox.Text = "new"
+        dialog.Correctionlistbox.Text = "knew"
+        Assert.True(dialog.scaddbutton.Enabled)
+        dialog.Correctionlistbox.Text = String.Empty
+        Assert.False(dialog.scaddbutton.Enabled)
+        dialog.Correctionlistbox.Text = "knew"
+        dialog.Shortcutlistbox.Text = "adn"
+        Assert.False(dialog.scaddbutton.Enabled)
         dialog.Shortcutlistbox.SelectedItem = "adn"
         dialog.scdeletebutton.PerformClick()
         dialog.okbutton.PerformClick()

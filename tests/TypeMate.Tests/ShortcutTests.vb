@@ -138,6 +138,25 @@ Public Class ShortcutTests
         Assert.True(editor.EditorBox.SelectionFont.Italic)
         Assert.True(editor.EditorBox.SelectionFont.Underline)
         Assert.Equal(Color.Red.ToArgb(), editor.EditorBox.SelectionColor.ToArgb())
+
+        ' Clicking into text of another size shows its style and leaves the text as it was.
+        editor.EditorBox.Select(3, 2)
+        editor.ItalicCheck.Checked = False
+        Handle(editor, "ItalicCheck_Click")
+        editor.SizeList.SelectedItem = "10"
+        editor.EditorBox.Select(0, 3)
+        editor.updategui()
+        Assert.True(editor.EditorBox.SelectionFont.Italic)
+        Assert.Equal(14.0F, editor.EditorBox.SelectionFont.Size)
+        Assert.True(editor.ItalicCheck.Checked)
+        ' So does text in another font, at a size that the size list lacks.
+        editor.selectfont("DejaVu Serif", 13, True, False, False)
+        editor.EditorBox.Select(3, 2)
+        editor.updategui()
+        editor.EditorBox.Select(0, 3)
+        editor.updategui()
+        Assert.Equal("DejaVu Serif", editor.EditorBox.SelectionFont.Name)
+        Assert.Equal(13.0F, editor.EditorBox.SelectionFont.Size)
         editor.CancelButton.PerformClick()
     End Sub
 

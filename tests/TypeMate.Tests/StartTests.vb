@@ -134,6 +134,7 @@ Public Class StartTests
         Assert.True(useplaintext)
         Assert.True(AreHotkeysMirrored())
         Assert.Equal("5000", clipboarddelay)
+        Assert.Equal(";", wordSeparators)
         Assert.Same(main.TrayMenu, main.TrayIcon.ContextMenu)
 
         enableexpansion = True : useplaintext = False : autolaunchex = False
