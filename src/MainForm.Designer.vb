@@ -28,13 +28,13 @@ Partial Class MainForm
         Me.ConnectItem = New System.Windows.Forms.MenuItem
         Me.DisconnectItem = New System.Windows.Forms.MenuItem
         Me.SeparatorItem1 = New System.Windows.Forms.MenuItem
+        Me.HotkeyMappingsItem = New System.Windows.Forms.MenuItem
         Me.SettingsItem = New System.Windows.Forms.MenuItem
-        Me.MenuItem7 = New System.Windows.Forms.MenuItem
         Me.OptionsItem = New System.Windows.Forms.MenuItem
         Me.SeparatorItem2 = New System.Windows.Forms.MenuItem
         Me.RegisterItem = New System.Windows.Forms.MenuItem
-        Me.MenuItem9 = New System.Windows.Forms.MenuItem
-        Me.HelpItem = New System.Windows.Forms.MenuItem
+        Me.SeparatorItem3 = New System.Windows.Forms.MenuItem
+        Me.AboutItem = New System.Windows.Forms.MenuItem
         Me.ExitItem = New System.Windows.Forms.MenuItem
         Me.PollTimer = New System.Windows.Forms.Timer(Me.components)
         Me.ClearTimer = New System.Windows.Forms.Timer(Me.components)
@@ -50,7 +50,7 @@ Partial Class MainForm
         '
         'TrayMenu
         '
-        Me.TrayMenu.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.ConnectItem, Me.DisconnectItem, Me.SeparatorItem1, Me.SettingsItem, Me.MenuItem7, Me.OptionsItem, Me.SeparatorItem2, Me.RegisterItem, Me.MenuItem9, Me.HelpItem, Me.ExitItem})
+        Me.TrayMenu.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.ConnectItem, Me.DisconnectItem, Me.SeparatorItem1, Me.HotkeyMappingsItem, Me.SettingsItem, Me.OptionsItem, Me.SeparatorItem2, Me.RegisterItem, Me.SeparatorItem3, Me.AboutItem, Me.ExitItem})
         '
         'ConnectItem
         '
@@ -68,15 +68,15 @@ Partial Class MainForm
         Me.SeparatorItem1.Index = 2
         Me.SeparatorItem1.Text = "-"
         '
+        'HotkeyMappingsItem
+        '
+        Me.HotkeyMappingsItem.Index = 3
+        Me.HotkeyMappingsItem.Text = "Hotkey Mappings"
+        '
         'SettingsItem
         '
-        Me.SettingsItem.Index = 3
-        Me.SettingsItem.Text = "Hotkey Mappings"
-        '
-        'MenuItem7
-        '
-        Me.MenuItem7.Index = 4
-        Me.MenuItem7.Text = "Settings"
+        Me.SettingsItem.Index = 4
+        Me.SettingsItem.Text = "Settings"
         '
         'OptionsItem
         '
@@ -93,15 +93,15 @@ Partial Class MainForm
         Me.RegisterItem.Index = 7
         Me.RegisterItem.Text = "Help / Support"
         '
-        'MenuItem9
+        'SeparatorItem3
         '
-        Me.MenuItem9.Index = 8
-        Me.MenuItem9.Text = "-"
+        Me.SeparatorItem3.Index = 8
+        Me.SeparatorItem3.Text = "-"
         '
-        'HelpItem
+        'AboutItem
         '
-        Me.HelpItem.Index = 9
-        Me.HelpItem.Text = "About"
+        Me.AboutItem.Index = 9
+        Me.AboutItem.Text = "About"
         '
         'ExitItem
         '
@@ -148,15 +148,15 @@ Partial Class MainForm
     Friend WithEvents ConnectItem As System.Windows.Forms.MenuItem
     Friend WithEvents DisconnectItem As System.Windows.Forms.MenuItem
     Friend WithEvents SeparatorItem1 As System.Windows.Forms.MenuItem
-    Friend WithEvents SettingsItem As System.Windows.Forms.MenuItem
+    Friend WithEvents HotkeyMappingsItem As System.Windows.Forms.MenuItem
     Friend WithEvents OptionsItem As System.Windows.Forms.MenuItem
     Friend WithEvents SeparatorItem2 As System.Windows.Forms.MenuItem
-    Friend WithEvents HelpItem As System.Windows.Forms.MenuItem
+    Friend WithEvents AboutItem As System.Windows.Forms.MenuItem
     Friend WithEvents ExitItem As System.Windows.Forms.MenuItem
     Friend WithEvents PollTimer As System.Windows.Forms.Timer
-    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents SettingsItem As System.Windows.Forms.MenuItem
     Friend WithEvents RegisterItem As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents SeparatorItem3 As System.Windows.Forms.MenuItem
     Friend WithEvents ClearTimer As System.Windows.Forms.Timer
     Friend WithEvents Hotkey As MCLHotkey.SystemWideHotkeyComponent
     Friend WithEvents TrialTimer As System.Windows.Forms.Timer

@@ -64,33 +64,33 @@ Public Class MainForm
 
 
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, _
+    Private Sub ConnectItem_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles ConnectItem.Click
         AppData.MirrorHotkeys()
     End Sub
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, _
+    Private Sub DisconnectItem_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles DisconnectItem.Click
         AppData.UnMirrorHotkeys()
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As System.Object, _
-    ByVal e As System.EventArgs) Handles SettingsItem.Click
+    Private Sub HotkeyMappingsItem_Click(ByVal sender As System.Object, _
+    ByVal e As System.EventArgs) Handles HotkeyMappingsItem.Click
         expansions.ShowDialog()
     End Sub
 
-    Private Sub MenuOpen_Click(ByVal sender As System.Object, _
+    Private Sub OptionsItem_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles OptionsItem.Click
         Options.ShowDialog()
     End Sub
 
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, _
-    ByVal e As System.EventArgs) Handles HelpItem.Click
+    Private Sub AboutItem_Click(ByVal sender As System.Object, _
+    ByVal e As System.EventArgs) Handles AboutItem.Click
         about.ShowDialog()
     End Sub
 
-    Private Sub MenuExit_Click(ByVal sender As System.Object, _
+    Private Sub ExitItem_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles ExitItem.Click
 
 
@@ -104,7 +104,7 @@ Public Class MainForm
     End Sub
 
 
-    Private Sub Timer1_Tick(ByVal sender As Object, _
+    Private Sub PollTimer_Tick(ByVal sender As Object, _
     ByVal e As System.EventArgs) Handles PollTimer.Tick
         ' Stop polling while this tick runs, so a slow CheckClipURL is not entered again by the
         ' next tick. Polling resumes at the end.
@@ -118,11 +118,11 @@ Public Class MainForm
         PollTimer.Enabled = True
     End Sub
 
-    Private Sub MenuItem7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
+    Private Sub SettingsItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SettingsItem.Click
         expansionrules.ShowDialog()
     End Sub
 
-    Private Sub MenuItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RegisterItem.Click
+    Private Sub RegisterItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RegisterItem.Click
         If Not RegStatus Then
             ' Opening support stops the recurring trial prompt.
             TrialTimer.Enabled = False
@@ -134,15 +134,15 @@ Public Class MainForm
     End Sub
 
 
-    Private Sub clipboardrestore_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearTimer.Tick
+    Private Sub ClearTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearTimer.Tick
         ' One-shot timer. It turns itself off, so the restore runs once, the Options delay after the
         ' timer is started.
         ClearTimer.Enabled = False
         RestoreClipboard(ClipboardBackup)
     End Sub
 
-    Private Sub Hotkey1_HotkeyPressed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Hotkey.HotkeyPressed
-        If CBool(AreHotkeysMirrored()) Then
+    Private Sub Hotkey_HotkeyPressed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Hotkey.HotkeyPressed
+        If AreHotkeysMirrored() Then
             UnMirrorHotkeys()
         Else
             MirrorHotkeys()

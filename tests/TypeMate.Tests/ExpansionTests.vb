@@ -24,9 +24,9 @@ Public Class ExpansionTests
         Assert.False(AreHotkeysMirrored())
         Assert.True(main.ConnectItem.Enabled)
         Assert.False(main.DisconnectItem.Enabled)
-        Handle(main, "Hotkey1_HotkeyPressed")
+        Handle(main, "Hotkey_HotkeyPressed")
         Assert.True(AreHotkeysMirrored())
-        Handle(main, "Hotkey1_HotkeyPressed")
+        Handle(main, "Hotkey_HotkeyPressed")
         Assert.False(AreHotkeysMirrored())
         main.Close()
     End Sub
@@ -49,7 +49,7 @@ Public Class ExpansionTests
     Public Sub ACopiedShortcutTitleBecomesItsExpansion()
         Dim main As MainForm = Mirrored()
         Clipboard.SetText("sig")
-        Handle(main, "Timer1_Tick")
+        Handle(main, "PollTimer_Tick")
         Assert.Equal("Best regards", Clipboard.GetText())
         Assert.Equal(Rtf, Clipboard.GetData(DataFormats.Rtf))
         Assert.Equal("before", ClipboardBackup)
@@ -62,9 +62,9 @@ Public Class ExpansionTests
         Dim main As MainForm = Mirrored()
         useplaintext = True
         Clipboard.SetText("sig")
-        Handle(main, "Timer1_Tick")
+        Handle(main, "PollTimer_Tick")
         Assert.True(Clipboard.ContainsData(DataFormats.Rtf))
-        Handle(main, "Timer1_Tick")
+        Handle(main, "PollTimer_Tick")
         Assert.False(Clipboard.ContainsData(DataFormats.Rtf))
         Assert.Equal("Best regards", Clipboard.GetText())
         main.Close()
@@ -76,7 +76,7 @@ Public Class ExpansionTests
         clipboardpause = True
         clipboarddelay = "2000"
         Clipboard.SetText("sig")
-        Handle(main, "Timer1_Tick")
+        Handle(main, "PollTimer_Tick")
         Assert.Equal(2000, main.ClearTimer.Interval)
         Assert.Equal("Best regards", Clipboard.GetText())
         Dim waited As Stopwatch = Stopwatch.StartNew()
