@@ -256,7 +256,7 @@ Public Module AppData
 #Region " Clipboard expansion "
 
     ''' <summary>The clipboard text seen at the last poll.</summary>
-    Public cURL As String = String.Empty
+    Public LastClipboardText As String = String.Empty
     Public MakeReadable As Boolean
     Public ClipboardBackup As String = String.Empty
 
@@ -264,18 +264,18 @@ Public Module AppData
     ''' While mirrored and expansion is enabled, a newly copied shortcut title is replaced on the
     ''' clipboard by its expansion, as RTF with its plain text.
     ''' </summary>
-    Public Sub CheckClipURL()
+    Public Sub CheckClipboard()
         Dim text As String = Clipboard.GetText()
-        If text = cURL Then Exit Sub
+        If text = LastClipboardText Then Exit Sub
         If AreHotkeysMirrored() And enableexpansion Then
             For Each item As shortcut In duplicate
                 If item.key = text Then
-                    ClipboardBackup = cURL
+                    ClipboardBackup = LastClipboardText
                     Dim data As New DataObject()
                     data.SetData(DataFormats.Rtf, item.tag)
                     data.SetText(item.value)
                     Clipboard.SetDataObject(data, True)
-                    cURL = item.value
+                    LastClipboardText = item.value
                     If useplaintext Then MakeReadable = True
                     If clipboardpause Then
                         MainForm.ClearTimer.Interval = CInt(clipboarddelay)
@@ -285,7 +285,7 @@ Public Module AppData
                 End If
             Next
         End If
-        cURL = text
+        LastClipboardText = text
     End Sub
 
     ''' <summary>Leaves only plain text on the clipboard.</summary>

@@ -106,14 +106,14 @@ Public Class MainForm
 
     Private Sub PollTimer_Tick(ByVal sender As Object, _
     ByVal e As System.EventArgs) Handles PollTimer.Tick
-        ' Stop polling while this tick runs, so a slow CheckClipURL is not entered again by the
+        ' Stop polling while this tick runs, so a slow CheckClipboard is not entered again by the
         ' next tick. Polling resumes at the end.
         PollTimer.Enabled = False
         If MakeReadable Then
             MakeReadable = False
-            RevertClipToText(cURL)
+            RevertClipToText(LastClipboardText)
         End If
-        CheckClipURL()
+        CheckClipboard()
 
         PollTimer.Enabled = True
     End Sub

@@ -9,7 +9,7 @@ Public Class ExpansionTests
         duplicate.Add(New AppData.shortcut With {.key = "sig", .value = "Best regards", .tag = Rtf})
         AppData.MirrorHotkeys()
         Clipboard.SetText("before")
-        CheckClipURL()
+        CheckClipboard()
         Return main
     End Function
 
@@ -94,14 +94,14 @@ Public Class ExpansionTests
         Dim main As MainForm = Mirrored()
         enableexpansion = False
         Clipboard.SetText("sig")
-        CheckClipURL()
+        CheckClipboard()
         Assert.Equal("sig", Clipboard.GetText())
         enableexpansion = True
         AppData.UnMirrorHotkeys()
         Clipboard.SetText("other")
-        CheckClipURL()
+        CheckClipboard()
         Clipboard.SetText("sig")
-        CheckClipURL()
+        CheckClipboard()
         Assert.Equal("sig", Clipboard.GetText())
         main.Close()
     End Sub
