@@ -90,7 +90,7 @@ Public Module AppData
     End Structure
 
     ''' <summary>The accepted list of shortcuts.</summary>
-    Public duplicate As New ArrayList
+    Public acceptedshortcuts As New ArrayList
 
     ''' <summary>
     ''' Each shortcut is a line with the lengths of its three fields, then the fields themselves,
@@ -147,12 +147,12 @@ Public Module AppData
         Return True
     End Function
 
-    ''' <summary>Creates the table if it is missing and fills duplicate from it.</summary>
+    ''' <summary>Creates the table if it is missing and fills acceptedshortcuts from it.</summary>
     Public Sub initdatabase()
         Using command As New SqliteCommand("CREATE TABLE IF NOT EXISTS shortcuts (title TEXT, expansion TEXT, rtf TEXT)", connection)
             command.ExecuteNonQuery()
         End Using
-        duplicate.Clear()
+        acceptedshortcuts.Clear()
         Using command As New SqliteCommand("SELECT title, expansion, rtf FROM shortcuts ORDER BY rowid", connection)
             Using reader As SqliteDataReader = command.ExecuteReader()
                 Do While reader.Read()
@@ -160,20 +160,20 @@ Public Module AppData
                     item.key = reader.GetString(0)
                     item.value = reader.GetString(1)
                     item.tag = reader.GetString(2)
-                    duplicate.Add(item)
+                    acceptedshortcuts.Add(item)
                 Loop
             End Using
         End Using
     End Sub
 
-    ''' <summary>Writes duplicate back to the database and closes it.</summary>
+    ''' <summary>Writes acceptedshortcuts back to the database and closes it.</summary>
     Public Sub closeconnection()
         Using transaction As SqliteTransaction = connection.BeginTransaction()
             Using command As New SqliteCommand("DELETE FROM shortcuts", connection, transaction)
                 command.ExecuteNonQuery()
             End Using
             Using command As New SqliteCommand("INSERT INTO shortcuts (title, expansion, rtf) VALUES (@title, @expansion, @rtf)", connection, transaction)
-                For Each item As shortcut In duplicate
+                For Each item As shortcut In acceptedshortcuts
                     command.Parameters.Clear()
                     command.Parameters.AddWithValue("@title", item.key)
                     command.Parameters.AddWithValue("@expansion", item.value)
@@ -197,7 +197,7 @@ Public Module AppData
         Public correction As String
     End Structure
 
-    Public tmpminorrules As New ArrayList
+    Public expansionrulelist As New ArrayList
 
     ''' <summary>One rule a line: shortcut, a tab, correction.</summary>
     Public Sub readexrulesfile(ByVal path As String, ByVal list As ArrayList)
@@ -210,7 +210,7 @@ Public Module AppData
         Next
     End Sub
 
-    Public Sub writeexminoconfigtofile(ByVal path As String, ByVal list As ArrayList)
+    Public Sub writeexrulesfile(ByVal path As String, ByVal list As ArrayList)
         Using writer As New IO.StreamWriter(path)
             For Each rule As tmprule In list
                 writer.WriteLine(rule.shortcut & ControlChars.Tab & rule.correction)
@@ -218,13 +218,13 @@ Public Module AppData
         End Using
     End Sub
 
-    Public Sub readexminoconfig()
-        tmpminorrules.Clear()
-        If IO.File.Exists(rulefile) Then readexrulesfile(rulefile, tmpminorrules)
+    Public Sub loadexpansionrules()
+        expansionrulelist.Clear()
+        If IO.File.Exists(rulefile) Then readexrulesfile(rulefile, expansionrulelist)
     End Sub
 
-    Public Sub saveexminolist()
-        If rulefile <> String.Empty Then writeexminoconfigtofile(rulefile, tmpminorrules)
+    Public Sub saveexpansionrules()
+        If rulefile <> String.Empty Then writeexrulesfile(rulefile, expansionrulelist)
     End Sub
 
 #End Region
@@ -268,7 +268,7 @@ Public Module AppData
         Dim text As String = Clipboard.GetText()
         If text = LastClipboardText Then Exit Sub
         If AreHotkeysMirrored() And enableexpansion Then
-            For Each item As shortcut In duplicate
+            For Each item As shortcut In acceptedshortcuts
                 If item.key = text Then
                     ClipboardBackup = LastClipboardText
                     Dim data As New DataObject()

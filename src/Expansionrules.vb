@@ -1,7 +1,7 @@
 Public Class expansionrules
 
     ''' <summary>
-    ''' Working copy of the rules that the dialog edits. It reaches tmpminorrules only when OK is
+    ''' Working copy of the rules that the dialog edits. It reaches expansionrulelist only when OK is
     ''' pressed, so Cancel leaves the committed rules untouched.
     ''' </summary>
     Dim tmrulecoll As New ArrayList
@@ -9,33 +9,33 @@ Public Class expansionrules
 
 
     Private Sub cancelbutclick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cancelbut.Click
-        ' Emptying the working copy is what discards the edits; tmpminorrules is never touched on
+        ' Emptying the working copy is what discards the edits; expansionrulelist is never touched on
         ' this path.
         tmrulecoll.Clear()
         Me.Close()
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If expsave Then
-            saveexminolist()
+            saveexpansionrules()
         End If
 
     End Sub
 
     Private Sub okbutclick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okbutton.Click
-        ' Commit: the working copy replaces tmpminorrules wholesale, so deletions made here carry
+        ' Commit: the working copy replaces expansionrulelist wholesale, so deletions made here carry
         ' over as well as additions.
-        tmpminorrules.Clear()
-        tmpminorrules.AddRange(tmrulecoll)
+        expansionrulelist.Clear()
+        expansionrulelist.AddRange(tmrulecoll)
         Me.Close()
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If expsave Then
-            saveexminolist()
+            saveexpansionrules()
         End If
     End Sub
 
     Private Sub loadrules(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         expsave = autosave
         If expsave Then
-            readexminoconfig()
+            loadexpansionrules()
         End If
 
         ' The context menu is removed while the dialog is open, and both OK and Cancel rebuild it.
@@ -46,7 +46,7 @@ Public Class expansionrules
         ' Cleared first so that reopening the dialog does not append a second copy of the
         ' committed rules.
         tmrulecoll.Clear()
-        tmrulecoll.AddRange(tmpminorrules)
+        tmrulecoll.AddRange(expansionrulelist)
 
         Call updatetextbox()
     End Sub
@@ -311,7 +311,7 @@ Public Class expansionrules
             System.Windows.Forms.Application.DoEvents()
             ' This writes the working copy, including edits that have not yet been committed with
             ' OK.
-            writeexminoconfigtofile(SaveFileDialog1.FileName, tmrulecoll)
+            writeexrulesfile(SaveFileDialog1.FileName, tmrulecoll)
             Me.UseWaitCursor = False
         End If
     End Sub

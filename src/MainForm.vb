@@ -51,7 +51,7 @@ Public Class MainForm
         End If
 
         If autosave Then
-            readexminoconfig()
+            loadexpansionrules()
         End If
 
         If autolaunchex Then

@@ -97,7 +97,7 @@ Public Class expansions
         labelcheck()
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' Discard the working copy; duplicate still holds the last accepted list.
+        ' Discard the working copy; acceptedshortcuts still holds the last accepted list.
         shortcutlist.Clear()
         Me.Close()
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
@@ -116,9 +116,9 @@ Public Class expansions
         MainForm.TrayIcon.ContextMenu = Nothing
         TreeView1.Nodes.Clear()
         shortcutlist.Clear()
-        ' The dialog works on a copy of duplicate; only OK writes it back, so Cancel leaves the
+        ' The dialog works on a copy of acceptedshortcuts; only OK writes it back, so Cancel leaves the
         ' shared list untouched.
-        shortcutlist.AddRange(duplicate)
+        shortcutlist.AddRange(acceptedshortcuts)
         populatetree()
     End Sub
 
@@ -177,8 +177,8 @@ Public Class expansions
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Replace the shared list's contents in place rather than assigning a new list.
-        duplicate.Clear()
-        duplicate.AddRange(shortcutlist)
+        acceptedshortcuts.Clear()
+        acceptedshortcuts.AddRange(shortcutlist)
         Me.Close()
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
         If conn Then

@@ -6,7 +6,7 @@ Public Class ExpansionTests
     ''' <summary>A mirrored program with one shortcut, "sig", after "before" was copied.</summary>
     Private Shared Function Mirrored() As MainForm
         Dim main As MainForm = FreshMainForm()
-        duplicate.Add(New AppData.shortcut With {.key = "sig", .value = "Best regards", .tag = Rtf})
+        acceptedshortcuts.Add(New AppData.shortcut With {.key = "sig", .value = "Best regards", .tag = Rtf})
         AppData.MirrorHotkeys()
         Clipboard.SetText("before")
         CheckClipboard()

@@ -42,7 +42,7 @@ Public Class RulesTests
         dialog.Shortcutlistbox.SelectedItem = "adn"
         dialog.scdeletebutton.PerformClick()
         dialog.okbutton.PerformClick()
-        Assert.Equal({Rule("teh", "the")}, tmpminorrules.Cast(Of tmprule)())
+        Assert.Equal({Rule("teh", "the")}, expansionrulelist.Cast(Of tmprule)())
         Assert.Same(main.TrayMenu, main.TrayIcon.ContextMenu)
 
         dialog = OpenRules()
@@ -50,7 +50,7 @@ Public Class RulesTests
         Answering(Sub() dialog.clearbutton.PerformClick(), Sub(box As Form) box.DialogResult = DialogResult.OK)
         Assert.Equal(0, dialog.Shortcutlistbox.Items.Count)
         dialog.cancelbut.PerformClick()
-        Assert.Equal({Rule("teh", "the")}, tmpminorrules.Cast(Of tmprule)())
+        Assert.Equal({Rule("teh", "the")}, expansionrulelist.Cast(Of tmprule)())
         main.Close()
     End Sub
 
@@ -77,7 +77,7 @@ Public Class RulesTests
     Public Sub RuleAndDictionaryFilesRoundTrip()
         Dim rules As New ArrayList From {Rule("teh", "the"), Rule("teh", "tea"), Rule("adn", "and")}
         Dim path As String = TempFile("rules.tmers")
-        writeexminoconfigtofile(path, rules)
+        writeexrulesfile(path, rules)
         Dim back As New ArrayList
         readexrulesfile(path, back)
         Assert.Equal(rules.ToArray(), back.ToArray())
@@ -94,7 +94,7 @@ Public Class RulesTests
     Public Sub WithAutoSaveTheDialogReadsAndWritesTheRuleFile()
         Dim main As MainForm = FreshMainForm()
         rulefile = TempFile("auto.tmers")
-        writeexminoconfigtofile(rulefile, New ArrayList From {Rule("teh", "the")})
+        writeexrulesfile(rulefile, New ArrayList From {Rule("teh", "the")})
         autosave = True
         Dim dialog As expansionrules = OpenRules()
         Assert.Equal({"teh"}, dialog.Shortcutlistbox.Items.Cast(Of String)())
@@ -138,14 +138,14 @@ Public Class RulesTests
     <Fact>
     Public Sub StartLoadsTheRulesAndTheDictionaryWhenAskedAndSkipsMissingFiles()
         Dim rules As String = TempFile("start.tmers")
-        writeexminoconfigtofile(rules, New ArrayList From {Rule("teh", "the")})
+        writeexrulesfile(rules, New ArrayList From {Rule("teh", "the")})
         Dim words As String = TempFile("start.dic")
         IO.File.WriteAllLines(words, {"hello"})
         writesetting("AutoSave", "1") : writesetting("AutoLoadRulefile", rules)
         writesetting("AutoLoadAC", "1") : writesetting("AutoLoadACFile", words)
         writesetting("AutoLaunchEX", "1")
         Dim main As MainForm = StartedMainForm()
-        Assert.Equal({Rule("teh", "the")}, tmpminorrules.Cast(Of tmprule)())
+        Assert.Equal({Rule("teh", "the")}, expansionrulelist.Cast(Of tmprule)())
         Assert.Equal({"hello"}, autocompletedictionary.Cast(Of String)())
         Assert.True(AreHotkeysMirrored())
         main.Close()
@@ -154,7 +154,7 @@ Public Class RulesTests
         writesetting("AutoLoadACFile", TempFile("missing.dic"))
         writesetting("AutoLaunchEX", "0")
         main = StartedMainForm()
-        Assert.Empty(tmpminorrules)
+        Assert.Empty(expansionrulelist)
         Assert.Empty(autocompletedictionary)
         Assert.False(AreHotkeysMirrored())
         writesetting("AutoSave", "0") : writesetting("AutoLoadAC", "0")

@@ -58,16 +58,16 @@ Public Class ShortcutTests
 
         dialog.Button1.PerformClick()
         Assert.Same(main.TrayMenu, main.TrayIcon.ContextMenu)
-        Dim kept As AppData.shortcut = Assert.Single(duplicate.Cast(Of AppData.shortcut)())
+        Dim kept As AppData.shortcut = Assert.Single(acceptedshortcuts.Cast(Of AppData.shortcut)())
         Assert.Equal("sg", kept.key)
         Assert.Equal("Best regards", kept.value)
         Assert.Contains("\b", kept.tag)
 
-        duplicate.Clear()
+        acceptedshortcuts.Clear()
         Assert.True(openconnection())
         initdatabase()
         closeconnection()
-        Assert.Equal(kept, Assert.Single(duplicate.Cast(Of AppData.shortcut)()))
+        Assert.Equal(kept, Assert.Single(acceptedshortcuts.Cast(Of AppData.shortcut)()))
         main.Close()
     End Sub
 
@@ -77,7 +77,7 @@ Public Class ShortcutTests
         Dim dialog As expansions = OpenDialog(main)
         Answering(Sub() dialog.newshortcut.PerformClick(), Answer("brb"), Write("Be right back"))
         dialog.Button2.PerformClick()
-        Assert.Empty(duplicate)
+        Assert.Empty(acceptedshortcuts)
         Assert.Same(main.TrayMenu, main.TrayIcon.ContextMenu)
 
         dialog = OpenDialog(main)
@@ -87,7 +87,7 @@ Public Class ShortcutTests
         dialog.deleteshortcut.PerformClick()
         Assert.Equal(0, dialog.TreeView1.Nodes.Count)
         dialog.Button1.PerformClick()
-        Assert.Empty(duplicate)
+        Assert.Empty(acceptedshortcuts)
         main.Close()
     End Sub
 

@@ -22,7 +22,7 @@ Friend Module Ui
         autolaunchex = False : autosave = False : autoloadac = False
         useplaintext = False : clipboardpause = False : clipboarddelay = "1000"
         rulefile = String.Empty : acfile = String.Empty
-        duplicate.Clear() : tmpminorrules.Clear() : autocompletedictionary.Clear()
+        acceptedshortcuts.Clear() : expansionrulelist.Clear() : autocompletedictionary.Clear()
         Return Forms.MainForm
     End Function
 
