@@ -48,10 +48,10 @@ Public Class expansionrules
         tmrulecoll.Clear()
         tmrulecoll.AddRange(expansionrulelist)
 
-        Call updatetextbox()
+        Call updateshortcutlistbox()
     End Sub
 
-    Private Sub updatetextbox()
+    Private Sub updateshortcutlistbox()
         Dim thetemprule As tmprule
         Try
             System.Windows.Forms.Application.DoEvents()
@@ -187,13 +187,13 @@ Public Class expansionrules
     Private Sub craddbutclick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles craddbutton.Click
         ' This must be read before the Add, because afterwards the shortcut always exists. It
         ' decides whether the shortcut list needs a rebuild.
-        Dim scalarnotexe As Boolean = Not shortcutalreadyexists(Shortcutlistbox.Text)
+        Dim shortcutisnew As Boolean = Not shortcutalreadyexists(Shortcutlistbox.Text)
         Dim thetemprule As tmprule = New tmprule
         thetemprule.shortcut = Shortcutlistbox.Text
         thetemprule.correction = Correctionlistbox.Text
         tmrulecoll.Add(thetemprule)
-        If scalarnotexe Then
-            updatetextbox()
+        If shortcutisnew Then
+            updateshortcutlistbox()
         End If
         updatecorrectionlistbox()
     End Sub
@@ -208,7 +208,7 @@ Public Class expansionrules
             thetemprule.shortcut = Shortcutlistbox.Text
             thetemprule.correction = Correctionlistbox.Text
             tmrulecoll.Add(thetemprule)
-            updatetextbox()
+            updateshortcutlistbox()
             updatecorrectionlistbox()
         End If
     End Sub
@@ -223,7 +223,7 @@ Public Class expansionrules
             If thetemprule.shortcut = Shortcutlistbox.Text Then tmrulecoll.Remove(thetemprule)
 
         Next
-        updatetextbox()
+        updateshortcutlistbox()
         Correctionlistbox.Items.Clear()
         Correctionlistbox.Text = String.Empty
 
@@ -269,12 +269,12 @@ Public Class expansionrules
         Return thereturnvalue
     End Function
 
-    Private Sub scdeletebutMOUSELEFT(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scdeletebutton.MouseHover
+    Private Sub scdeletebuthover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scdeletebutton.MouseHover
         ToolTip1.SetToolTip(scdeletebutton, "Delete expansion rule for selected shortcut")
 
     End Sub
 
-    Private Sub craddbutMOUSELEFT(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles craddbutton.MouseHover
+    Private Sub craddbuthover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles craddbutton.MouseHover
         ' An existing shortcut gets the new correction attached; otherwise the same click creates
         ' a new rule.
         If (Not Shortcutlistbox.Text = String.Empty) And Me.shortcutalreadyexists(Shortcutlistbox.Text) Then
@@ -284,10 +284,10 @@ Public Class expansionrules
         End If
     End Sub
 
-    Private Sub crdeletebutMOUSELEFT(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crdeletebutton.MouseHover
+    Private Sub crdeletebuthover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crdeletebutton.MouseHover
         ToolTip1.SetToolTip(crdeletebutton, "Delete selected correction")
     End Sub
-    Private Sub scaddbutMOUSELEFT(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scaddbutton.MouseHover
+    Private Sub scaddbuthover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scaddbutton.MouseHover
         ToolTip1.SetToolTip(scaddbutton, "Create new rule with selected shortcut")
     End Sub
 
@@ -299,7 +299,7 @@ Public Class expansionrules
             If MsgBox("Are you sure you want to delete every existing rule e and load a new rule file?", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkCancel, "Load Expansion Rules") = MsgBoxResult.Ok Then
                 tmrulecoll.Clear()
                 readexrulesfile(OpenFileDialog1.FileName, tmrulecoll)
-                updatetextbox()
+                updateshortcutlistbox()
             End If
         End If
     End Sub
@@ -321,7 +321,7 @@ Public Class expansionrules
             ' This only empties the working copy. The committed rules stay until OK, and Cancel
             ' restores them.
             tmrulecoll.Clear()
-            updatetextbox()
+            updateshortcutlistbox()
         End If
     End Sub
 End Class
