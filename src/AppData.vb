@@ -247,7 +247,7 @@ Public Module AppData
         If IO.File.Exists(acfile) Then loaddic(acfile, autocompletedictionary)
     End Sub
 
-    Public Sub reloadlanguage()
+    Public Sub savelanguage()
         If acfile <> String.Empty Then savedic(acfile, autocompletedictionary)
     End Sub
 

@@ -5,7 +5,7 @@ Public Class autocompleterules
     ''' Working copy of autocompletedictionary. Every edit goes here, and only the OK button copies
     ''' it back, so Cancel discards the changes.
     ''' </summary>
-    Dim thendictionary As New ArrayList
+    Dim workingdictionary As New ArrayList
     Private reloadlanguagesettings As Boolean
     Sub New()
         InitializeComponent()
@@ -15,23 +15,23 @@ Public Class autocompleterules
         reloadlanguagesettings = autoloadac
         If reloadlanguagesettings Then loadlanguage()
         ' The context menu stays removed while the dialog is open. Both OK and Cancel put
-        ' typoramenu back.
+        ' TrayMenu back.
         MainForm.TrayIcon.ContextMenu = Nothing
 
         EntryListBox.Items.Clear()
-        thendictionary.Clear()
+        workingdictionary.Clear()
 
         ' The entries are copied into the working list, so edits leave autocompletedictionary
         ' untouched until OK.
-        thendictionary.AddRange(autocompletedictionary)
+        workingdictionary.AddRange(autocompletedictionary)
 
-        loaddictionary()
+        updateentrylistbox()
     End Sub
     Private Sub cancelbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
-        thendictionary.Clear()
+        workingdictionary.Clear()
         Me.Close()
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
-        If reloadlanguagesettings Then reloadlanguage()
+        If reloadlanguagesettings Then savelanguage()
 
 
     End Sub
@@ -40,16 +40,16 @@ Public Class autocompleterules
         ' Clear and AddRange refill the same list object rather than replacing it, so other
         ' holders of autocompletedictionary see the new entries.
         autocompletedictionary.Clear()
-        autocompletedictionary.AddRange(thendictionary)
+        autocompletedictionary.AddRange(workingdictionary)
         Me.Close()
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
-        If reloadlanguagesettings Then reloadlanguage()
+        If reloadlanguagesettings Then savelanguage()
     End Sub
     Private Sub clearbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearButton.Click
 
         If MsgBox("Are you sure you want to empty your autocomplete dictionary?", MsgBoxStyle.Question Or MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical, "Empty dictionary") = MsgBoxResult.Ok Then
-            thendictionary.Clear()
-            loaddictionary()
+            workingdictionary.Clear()
+            updateentrylistbox()
         End If
 
     End Sub
@@ -57,19 +57,19 @@ Public Class autocompleterules
         If MsgBox("This will replace your current dictionary. Do you want to proceed?", MsgBoxStyle.Question Or MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical, "Replace dictionary") = MsgBoxResult.Ok Then
             If OpenFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' Clearing first makes the file replace the list instead of appending to it.
-                thendictionary.Clear()
-                loaddic(OpenFileDialog.FileName, thendictionary)
-                loaddictionary()
+                workingdictionary.Clear()
+                loaddic(OpenFileDialog.FileName, workingdictionary)
+                updateentrylistbox()
             End If
         End If
 
     End Sub
     Private Sub savebutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         If SaveFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            savedic(SaveFileDialog.FileName, thendictionary)
+            savedic(SaveFileDialog.FileName, workingdictionary)
         End If
     End Sub
-    Public Sub loaddictionary()
+    Public Sub updateentrylistbox()
         Try
             Application.DoEvents()
             Cursor.Current = Cursors.WaitCursor
@@ -82,7 +82,7 @@ Public Class autocompleterules
             ' With empty text and no selection after the refill, checkrequirements disables both
             ' Add and Delete until the user types or picks an entry.
             EntryListBox.Text = String.Empty
-            For Each line In thendictionary
+            For Each line In workingdictionary
                 EntryListBox.Items.Add(line)
 
             Next
@@ -130,20 +130,20 @@ Public Class autocompleterules
 
         'Check if entry is listed
 
-        For Each ALine In thendictionary
+        For Each ALine In workingdictionary
             If ALine = theentry Then entryalreadyexists = True
         Next
     End Function
 
     Private Sub acaddbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
-        thendictionary.Add(EntryListBox.Text)
-        loaddictionary()
+        workingdictionary.Add(EntryListBox.Text)
+        updateentrylistbox()
     End Sub
     Private Sub acdeletebutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteButton.Click
         ' Removes only the first entry equal to the text. Text that matches no entry changes
         ' nothing.
-        thendictionary.Remove(EntryListBox.Text)
-        loaddictionary()
+        workingdictionary.Remove(EntryListBox.Text)
+        updateentrylistbox()
     End Sub
     Private Sub Autocompletelistbox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EntryListBox.SelectedIndexChanged
         checkrequirements()
