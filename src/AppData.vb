@@ -15,7 +15,7 @@ Public Module AppData
     Public autoloadac As Boolean
     Public timerpause As Boolean
     Public enableexpansion As Boolean
-    Public modemaychange As Boolean
+    Public accapitalization As Boolean
     Public autocomplete As Boolean
     Public clipboardpause As Boolean
     Public useplaintext As Boolean
@@ -42,7 +42,7 @@ Public Module AppData
         autoloadac = readsetting("AutoLoadAC", "0") = "1"
         timerpause = readsetting("PauseProcessing", "0") = "1"
         enableexpansion = readsetting("EnableExpansion", "1") = "1"
-        modemaychange = readsetting("ACCapitalization", "0") = "1"
+        accapitalization = readsetting("ACCapitalization", "0") = "1"
         autocomplete = readsetting("AutoComplete", "0") = "1"
         clipboardpause = readsetting("RestoreClipboard", "0") = "1"
         useplaintext = readsetting("UsePlaintext", "0") = "1"

@@ -4,12 +4,12 @@
 ''' by these handlers, not by its name or caption.
 ''' </summary>
 Public Class Options
-    Private appactive As Boolean
+    Private wasmirrored As Boolean
     Private Sub Options_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Remember whether hooks were running, so the dialog only resumes hooks that it paused
         ' itself.
-        appactive = AreHotkeysMirrored()
-        If appactive Then
+        wasmirrored = AreHotkeysMirrored()
+        If wasmirrored Then
             UnMirrorHotkeys()
         End If
         ' The tray menu is detached while the dialog is open and reattached on OK or Cancel.
@@ -41,7 +41,7 @@ Public Class Options
         Else
             enablecheck.Checked = False
         End If
-        If modemaychange Then
+        If accapitalization Then
             autocorrectcheck.Checked = True
         Else
             autocorrectcheck.Checked = False
@@ -75,7 +75,7 @@ Public Class Options
     Private Sub Cancelbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancelbut.Click
         Me.Close()
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
-        If appactive Then
+        If wasmirrored Then
             MirrorHotkeys()
         End If
     End Sub
@@ -124,10 +124,10 @@ Public Class Options
             writesetting("EnableExpansion", "0")
         End If
         If autocorrectcheck.Checked = True Then
-            modemaychange = True
+            accapitalization = True
             writesetting("ACCapitalization", "1")
         Else
-            modemaychange = False
+            accapitalization = False
             writesetting("ACCapitalization", "0")
         End If
         If autocompletecheck.Checked = True Then
@@ -161,7 +161,7 @@ Public Class Options
         acfile = autocompletefilenametext.Text
         wordSeparators = wordsep.Text
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
-        If appactive Then
+        If wasmirrored Then
             MirrorHotkeys()
         End If
     End Sub

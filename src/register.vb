@@ -1,11 +1,11 @@
 Public Class register
-    Private registervar As Boolean
+    Private wasmirrored As Boolean
 
     Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         Me.Close()
         MainForm.RegisterItem.Enabled = True
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
-        If registervar Then
+        If wasmirrored Then
             MirrorHotkeys()
         End If
     End Sub
@@ -28,7 +28,7 @@ Public Class register
 
         Me.Close()
         MainForm.TrayIcon.ContextMenu = MainForm.TrayMenu
-        If registervar Then
+        If wasmirrored Then
             MirrorHotkeys()
         End If
     End Sub
@@ -36,8 +36,8 @@ Public Class register
     Private Sub register_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Hotkeys are turned off only when mirrored. The same flag decides whether they are
         ' restored on close, so it must not change in between.
-        registervar = AreHotkeysMirrored()
-        If registervar Then
+        wasmirrored = AreHotkeysMirrored()
+        If wasmirrored Then
             UnMirrorHotkeys()
         End If
         ' Clearing each box raises TextChanged, which runs validation again.
