@@ -25,8 +25,8 @@ Public Class expansions
             Dim shortcutstuff As String
             shortcutstuff = richtext.EditorBox.Text
             TreeView1.Nodes.Add(shorttitle, shorttitle)
-            Dim editor As Integer = TreeView1.Nodes.IndexOfKey(shorttitle)
-            TreeView1.Nodes(editor).Nodes.Add(shortcutstuff)
+            Dim index As Integer = TreeView1.Nodes.IndexOfKey(shorttitle)
+            TreeView1.Nodes(index).Nodes.Add(shortcutstuff)
             TreeView1.ExpandAll()
             Dim info As New shortcut
             With info
@@ -200,26 +200,24 @@ Public Class expansions
             Dim shorttitle As String = AddExpansionTitle.Tag.Text
             Dim shortcutlistcopy As New ArrayList
             shortcutlistcopy.AddRange(shortcutlist)
-            Dim mama As shortcut
-            For Each mama In shortcutlistcopy
-                Dim temp As shortcut = mama
-                Dim real As shortcut = temp
+            Dim entry As shortcut
+            For Each entry In shortcutlistcopy
+                Dim temp As shortcut = entry
                 ' Remove drops the first equal entry and Add appends, so renamed entries move to
                 ' the end of the list and reorder the tree on the next rebuild.
                 If temp.key = TreeView1.SelectedNode.Text Then
                     temp.key = shorttitle
-                    shortcutlist.Remove(real)
+                    shortcutlist.Remove(entry)
                     shortcutlist.Add(temp)
                 End If
             Next
             TreeView1.SelectedNode.Text = shorttitle
         Else
             Dim shortcuttag As String = String.Empty
-            Dim mama As shortcut
-            For Each mama In shortcutlist
-                Dim itemmy As shortcut = mama
-                If itemmy.key = TreeView1.SelectedNode.Parent.Text And itemmy.value = TreeView1.SelectedNode.Text Then
-                    shortcuttag = itemmy.tag
+            Dim entry As shortcut
+            For Each entry In shortcutlist
+                If entry.key = TreeView1.SelectedNode.Parent.Text And entry.value = TreeView1.SelectedNode.Text Then
+                    shortcuttag = entry.tag
                     Exit For
                 End If
             Next
@@ -233,13 +231,12 @@ Public Class expansions
                 Dim item As shortcut
                 For Each item In shortcutlistcopy
                     Dim temp As shortcut = item
-                    Dim real As shortcut = temp
                     ' Every entry with the same title and plain text gets the new content, not
                     ' only the first one found.
                     If temp.key = TreeView1.SelectedNode.Parent.Text And temp.value = TreeView1.SelectedNode.Text Then
                         temp.value = shortcutstuff
                         temp.tag = tag
-                        shortcutlist.Remove(real)
+                        shortcutlist.Remove(item)
                         shortcutlist.Add(temp)
                         TreeView1.SelectedNode.Text = shortcutstuff
                     End If

@@ -48,7 +48,7 @@ Public Class richtext
 
         ' Starts from Regular and adds each chosen flag, e.g. bold and underline give Bold Or
         ' Underline.
-        Dim fs As FontStyle = New FontStyle
+        Dim fs As FontStyle
         fs = FontStyle.Regular
         If bold = True Then
             fs = fs Or FontStyle.Bold
