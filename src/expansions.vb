@@ -21,18 +21,18 @@ Public Class expansions
         If dialresult = Windows.Forms.DialogResult.OK Then
             ' The RTF keeps the formatting for the expansion; the plain text is the node label and
             ' the match key for edits and deletes.
-            Dim tagstuff As String = richtext.EditorBox.Rtf
-            Dim shortcutstuff As String
-            shortcutstuff = richtext.EditorBox.Text
+            Dim expansionrtf As String = richtext.EditorBox.Rtf
+            Dim expansiontext As String
+            expansiontext = richtext.EditorBox.Text
             TreeView1.Nodes.Add(shorttitle, shorttitle)
             Dim index As Integer = TreeView1.Nodes.IndexOfKey(shorttitle)
-            TreeView1.Nodes(index).Nodes.Add(shortcutstuff)
+            TreeView1.Nodes(index).Nodes.Add(expansiontext)
             TreeView1.ExpandAll()
             Dim info As New shortcut
             With info
                 .key = shorttitle
-                .value = shortcutstuff
-                .tag = tagstuff
+                .value = expansiontext
+                .tag = expansionrtf
             End With
             shortcutlist.Add(info)
         End If
@@ -52,12 +52,12 @@ Public Class expansions
         Dim res As DialogResult = richtext.ShowDialog
         If res = Windows.Forms.DialogResult.OK Then
             Dim tag As String = richtext.EditorBox.Rtf
-            Dim shortcutstuff As String = richtext.EditorBox.Text
-            TreeView1.SelectedNode.Nodes.Add(shortcutstuff)
+            Dim expansiontext As String = richtext.EditorBox.Text
+            TreeView1.SelectedNode.Nodes.Add(expansiontext)
             TreeView1.ExpandAll()
             Dim info As New shortcut
             info.key = TreeView1.SelectedNode.Text
-            info.value = shortcutstuff
+            info.value = expansiontext
             info.tag = tag
             shortcutlist.Add(info)
         End If
@@ -225,7 +225,7 @@ Public Class expansions
             richtext.ShowDialog()
             If richtext.DialogResult = Windows.Forms.DialogResult.OK Then
                 Dim tag As String = richtext.EditorBox.Rtf
-                Dim shortcutstuff As String = richtext.EditorBox.Text
+                Dim expansiontext As String = richtext.EditorBox.Text
                 Dim shortcutlistcopy As New ArrayList
                 shortcutlistcopy.AddRange(shortcutlist)
                 Dim item As shortcut
@@ -234,11 +234,11 @@ Public Class expansions
                     ' Every entry with the same title and plain text gets the new content, not
                     ' only the first one found.
                     If temp.key = TreeView1.SelectedNode.Parent.Text And temp.value = TreeView1.SelectedNode.Text Then
-                        temp.value = shortcutstuff
+                        temp.value = expansiontext
                         temp.tag = tag
                         shortcutlist.Remove(item)
                         shortcutlist.Add(temp)
-                        TreeView1.SelectedNode.Text = shortcutstuff
+                        TreeView1.SelectedNode.Text = expansiontext
                     End If
                 Next
             End If
